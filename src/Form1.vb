@@ -1,0 +1,55 @@
+Imports System.IO
+
+Public Class Form1
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim Type As String
+        ' unrar.exe and 7z.exe must sit in the program's own startup folder.
+        Dim Path = Application.StartupPath
+        Dim zipfiles As String
+        zipfiles = TextBox1.Text
+        Dim movefiles = TextBox2.Text
+
+        If zipfiles = "" Or movefiles = "" Then
+            MsgBox("不能为空！", , "错误")
+            Exit Sub
+        ElseIf zipfiles = "" And movefiles = "" Then
+            MsgBox("不能为空！", , "错误")
+            Exit Sub
+        End If
+
+        If RadioButton1.Checked() Then Type = "RAR"
+        If RadioButton2.Checked() Then Type = "ZIP"
+        If RadioButton3.Checked() Then Type = "7Z"
+
+        If Type = "RAR" Then
+            Dim di As New DirectoryInfo(zipfiles)
+            ' Only the top level of the folder is searched.
+            Dim ds = di.GetFiles("*.rar")
+            For Each d As FileInfo In ds
+                ' Shell returns without waiting, so every archive's extractor starts at once and
+                ' the click ends before extraction finishes.
+                Shell(Path + "\unrar.exe x -y """ + d.FullName + """ -ad " + movefiles, vbMinimizedFocus)
+            Next
+
+        End If
+        If Type = "ZIP" Then
+            Dim di As New DirectoryInfo(zipfiles)
+            Dim ds = di.GetFiles("*.zip")
+            For Each d As FileInfo In ds
+                ' 7z needs the output folder directly after -o, with no space.
+                Shell(Path + "\7z.exe x -y """ + d.FullName + """ -o" + movefiles, vbMinimizedFocus)
+            Next
+        End If
+
+        If Type = "7Z" Then
+            Dim di As New DirectoryInfo(zipfiles)
+            Dim ds = di.GetFiles("*.7z")
+            For Each d As FileInfo In ds
+                Shell(Path + "\7z.exe x -y """ + d.FullName + """ -o" + movefiles, vbMinimizedFocus)
+            Next
+        End If
+
+    End Sub
+
+End Class
