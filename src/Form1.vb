@@ -27,9 +27,7 @@ Public Class Form1
             ' Only the top level of the folder is searched.
             Dim ds = di.GetFiles("*.rar")
             For Each d As FileInfo In ds
-                ' Shell returns without waiting, so every archive's extractor starts at once and
-                ' the click ends before extraction finishes.
-                Shell(Path + "\unrar.exe x -y """ + d.FullName + """ -ad " + movefiles, vbMinimizedFocus)
+                Shell(Path + "\unrar.exe x -y """ + d.FullName + """ -ad " + movefiles, vbMinimizedFocus, True)
             Next
 
         End If
@@ -38,7 +36,7 @@ Public Class Form1
             Dim ds = di.GetFiles("*.zip")
             For Each d As FileInfo In ds
                 ' 7z needs the output folder directly after -o, with no space.
-                Shell(Path + "\7z.exe x -y """ + d.FullName + """ -o" + movefiles, vbMinimizedFocus)
+                Shell(Path + "\7z.exe x -y """ + d.FullName + """ -o" + movefiles, vbMinimizedFocus, True)
             Next
         End If
 
@@ -46,7 +44,7 @@ Public Class Form1
             Dim di As New DirectoryInfo(zipfiles)
             Dim ds = di.GetFiles("*.7z")
             For Each d As FileInfo In ds
-                Shell(Path + "\7z.exe x -y """ + d.FullName + """ -o" + movefiles, vbMinimizedFocus)
+                Shell(Path + "\7z.exe x -y """ + d.FullName + """ -o" + movefiles, vbMinimizedFocus, True)
             Next
         End If
 
