@@ -52,27 +52,19 @@ Public Class JobTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub ZipArchivesLandInTargetAndRarIsLeft()
+    <Theory>
+    <InlineData("RadioButton2", "zip")>
+    <InlineData("RadioButton3", "7z")>
+    Public Sub ChosenArchivesLandInTargetAndRarIsLeft(choice As String, extension As String)
         Dim archives = NewFolder(), target = NewFolder()
-        Make7z(Path.Combine(archives, "a.zip"), "a.txt=first")
-        Make7z(Path.Combine(archives, "b.zip"), "sub/b.txt=second")
+        Make7z(Path.Combine(archives, "a." & extension), "a.txt=first")
+        Make7z(Path.Combine(archives, "b." & extension), "sub/b.txt=second")
         File.Copy(Path.Combine(Project, "tests", "data", "one.rar"), Path.Combine(archives, "one.rar"))
-        Click("RadioButton2", archives, target)
+        Click(choice, archives, target)
         Assert.Equal("first", File.ReadAllText(Path.Combine(target, "a.txt")))
         Assert.Equal("second", File.ReadAllText(Path.Combine(target, "sub", "b.txt")))
         Assert.False(File.Exists(Path.Combine(target, "one.txt")))
         Assert.False(Directory.Exists(Path.Combine(target, "one")))
-    End Sub
-
-    <Fact>
-    Public Sub SevenZipArchivesLandInTarget()
-        Dim archives = NewFolder(), target = NewFolder()
-        Make7z(Path.Combine(archives, "a.7z"), "a.txt=first")
-        Make7z(Path.Combine(archives, "b.7z"), "sub/b.txt=second")
-        Click("RadioButton3", archives, target)
-        Assert.Equal("first", File.ReadAllText(Path.Combine(target, "a.txt")))
-        Assert.Equal("second", File.ReadAllText(Path.Combine(target, "sub", "b.txt")))
     End Sub
 
     <Fact>
