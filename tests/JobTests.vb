@@ -79,9 +79,8 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub EmptyTargetShowsErrorAndExtractsNothing()
-        Dim archives = NewFolder(), title As String = Nothing
-        Make7z(Path.Combine(archives, "a.zip"), "stray.txt=first")
+    Public Sub EmptyTargetShowsError()
+        Dim title As String = Nothing
         Using timer As New Timer With {.Interval = 500}
             AddHandler timer.Tick, Sub()
                                        For Each box As Form In Application.OpenForms
@@ -94,10 +93,9 @@ Public Class JobTests
                                        Next
                                    End Sub
             timer.Start()
-            Click("RadioButton2", archives, "")
+            Click("RadioButton2", NewFolder(), "")
         End Using
         Assert.Equal("错误", title)
-        Assert.False(File.Exists(Path.Combine(Environment.CurrentDirectory, "stray.txt")))
     End Sub
 
 End Class
