@@ -17,6 +17,10 @@ Public Class Form1
             MsgBox("不能为空！", , "错误")
             Exit Sub
         End If
+        If Not Directory.Exists(zipfiles) Then
+            MsgBox("文件夹不存在！", , "错误")
+            Exit Sub
+        End If
 
         If RadioButton1.Checked() Then Type = "RAR"
         If RadioButton2.Checked() Then Type = "ZIP"
@@ -27,7 +31,7 @@ Public Class Form1
             ' Only the top level of the folder is searched.
             Dim ds = di.GetFiles("*.rar")
             For Each d As FileInfo In ds
-                Shell(Path + "\unrar.exe x -y """ + d.FullName + """ -ad " + movefiles, vbMinimizedFocus, True)
+                Shell("""" + Path + "\unrar.exe"" x -y """ + d.FullName + """ -ad """ + movefiles + """", vbMinimizedFocus, True)
             Next
 
         End If
@@ -36,7 +40,7 @@ Public Class Form1
             Dim ds = di.GetFiles("*.zip")
             For Each d As FileInfo In ds
                 ' 7z needs the output folder directly after -o, with no space.
-                Shell(Path + "\7z.exe x -y """ + d.FullName + """ -o" + movefiles, vbMinimizedFocus, True)
+                Shell("""" + Path + "\7z.exe"" x -y """ + d.FullName + """ -o""" + movefiles + """", vbMinimizedFocus, True)
             Next
         End If
 
@@ -44,7 +48,7 @@ Public Class Form1
             Dim di As New DirectoryInfo(zipfiles)
             Dim ds = di.GetFiles("*.7z")
             For Each d As FileInfo In ds
-                Shell(Path + "\7z.exe x -y """ + d.FullName + """ -o" + movefiles, vbMinimizedFocus, True)
+                Shell("""" + Path + "\7z.exe"" x -y """ + d.FullName + """ -o""" + movefiles + """", vbMinimizedFocus, True)
             Next
         End If
 

@@ -8,8 +8,9 @@ Public Class JobTests
     Private ReadOnly Here As String = AppDomain.CurrentDomain.BaseDirectory
     Private ReadOnly Project As String = Path.Combine(Here, "..", "..", "..", "..")
 
+    ' The name holds a space, as a user's folder may.
     Private Function NewFolder() As String
-        Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Dim folder = Path.Combine(Path.GetTempPath(), "job " & Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
         Return folder
     End Function
@@ -78,8 +79,10 @@ Public Class JobTests
         Assert.Equal("world", File.ReadAllText(Path.Combine(target, "two", "sub", "two.txt")))
     End Sub
 
-    <Fact>
-    Public Sub EmptyTargetShowsError()
+    <Theory>
+    <InlineData("", "")>
+    <InlineData("missing", "target")>
+    Public Sub EmptyTargetOrMissingArchiveFolderShowsError(archives As String, target As String)
         Dim title As String = Nothing
         Using timer As New Timer With {.Interval = 500}
             AddHandler timer.Tick, Sub()
@@ -93,7 +96,7 @@ Public Class JobTests
                                        Next
                                    End Sub
             timer.Start()
-            Click("RadioButton2", NewFolder(), "")
+            Click("RadioButton2", Path.Combine(NewFolder(), archives), target)
         End Using
         Assert.Equal("错误", title)
     End Sub
