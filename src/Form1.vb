@@ -6,18 +6,18 @@ Public Class Form1
         Dim Type As String
         ' unrar.exe and 7z.exe must sit in the program's own startup folder.
         Dim Path = Application.StartupPath
-        Dim zipfiles As String
-        zipfiles = TextBox1.Text
-        Dim movefiles = TextBox2.Text
+        Dim archiveFolder As String
+        archiveFolder = TextBox1.Text
+        Dim targetFolder = TextBox2.Text
 
-        If zipfiles = "" Or movefiles = "" Then
+        If archiveFolder = "" Or targetFolder = "" Then
             MsgBox("不能为空！", , "错误")
             Exit Sub
-        ElseIf zipfiles = "" And movefiles = "" Then
+        ElseIf archiveFolder = "" And targetFolder = "" Then
             MsgBox("不能为空！", , "错误")
             Exit Sub
         End If
-        If Not Directory.Exists(zipfiles) Then
+        If Not Directory.Exists(archiveFolder) Then
             MsgBox("文件夹不存在！", , "错误")
             Exit Sub
         End If
@@ -27,28 +27,28 @@ Public Class Form1
         If RadioButton3.Checked() Then Type = "7Z"
 
         If Type = "RAR" Then
-            Dim di As New DirectoryInfo(zipfiles)
+            Dim di As New DirectoryInfo(archiveFolder)
             ' Only the top level of the folder is searched.
             Dim ds = di.GetFiles("*.rar")
             For Each d As FileInfo In ds
-                Shell("""" + Path + "\unrar.exe"" x -y """ + d.FullName + """ -ad """ + movefiles + """", vbMinimizedFocus, True)
+                Shell("""" + Path + "\unrar.exe"" x -y """ + d.FullName + """ -ad """ + targetFolder + """", vbMinimizedFocus, True)
             Next
 
         End If
         If Type = "ZIP" Then
-            Dim di As New DirectoryInfo(zipfiles)
+            Dim di As New DirectoryInfo(archiveFolder)
             Dim ds = di.GetFiles("*.zip")
             For Each d As FileInfo In ds
                 ' 7z needs the output folder directly after -o, with no space.
-                Shell("""" + Path + "\7z.exe"" x -y """ + d.FullName + """ -o""" + movefiles + """", vbMinimizedFocus, True)
+                Shell("""" + Path + "\7z.exe"" x -y """ + d.FullName + """ -o""" + targetFolder + """", vbMinimizedFocus, True)
             Next
         End If
 
         If Type = "7Z" Then
-            Dim di As New DirectoryInfo(zipfiles)
+            Dim di As New DirectoryInfo(archiveFolder)
             Dim ds = di.GetFiles("*.7z")
             For Each d As FileInfo In ds
-                Shell("""" + Path + "\7z.exe"" x -y """ + d.FullName + """ -o""" + movefiles + """", vbMinimizedFocus, True)
+                Shell("""" + Path + "\7z.exe"" x -y """ + d.FullName + """ -o""" + targetFolder + """", vbMinimizedFocus, True)
             Next
         End If
 
