@@ -22,9 +22,9 @@ Public Class Form1
             Exit Sub
         End If
 
-        If RadioButton1.Checked() Then archiveType = "RAR"
-        If RadioButton2.Checked() Then archiveType = "ZIP"
-        If RadioButton3.Checked() Then archiveType = "7Z"
+        If RadioButton1.Checked Then archiveType = "RAR"
+        If RadioButton2.Checked Then archiveType = "ZIP"
+        If RadioButton3.Checked Then archiveType = "7Z"
 
         If archiveType = "RAR" Then
             Dim di As New DirectoryInfo(archiveFolder)
